@@ -14,7 +14,7 @@ Imports System.Xml.Serialization
 <Serializable()> _
 <DataContractAttribute(IsReference:=True)> _
 Partial Public Class peticionesinformacion
-    Inherits Global.System.Data.Objects.DataClasses.EntityObject
+    Inherits Global.System.Data.Entity.Core.Objects.DataClasses.EntityObject
 #Region "Factory Method"
 
     '''<summary>
