@@ -45,6 +45,13 @@ Public Module ReescrituraSql
                 Case Clase.Texto
                     r.Append(If(t.Valor.StartsWith("N", StringComparison.OrdinalIgnoreCase), t.Valor.Substring(1), t.Valor))
                 Case Clase.Simbolo
+                    Dim a = Anterior(p, i), s = Siguiente(p, i)
+                    If t.Valor = "+" AndAlso (a >= 0 AndAlso p(a).Tipo = Clase.Texto OrElse s >= 0 AndAlso p(s).Tipo = Clase.Texto) Then
+                        ' String concatenation next to a literal.
+                        r.Append("||")
+                        i += 1
+                        Continue While
+                    End If
                     If t.Valor = "(" Then nivel += 1
                     If t.Valor = ")" Then
                         CierraLimites(r, limites, nivel)
@@ -53,7 +60,24 @@ Public Module ReescrituraSql
                     r.Append(t.Valor)
                 Case Clase.Palabra
                     Dim s = Siguiente(p, i)
-                    If t.Es("LIKE") Then
+                    If t.Es("CHARINDEX") AndAlso s >= 0 AndAlso p(s).Valor = "(" Then
+                        ' CHARINDEX(x, y), without regard to case as SQL Server's usual collation.
+                        Dim args As New List(Of StringBuilder) From {New StringBuilder()}
+                        Dim prof = 0, j = s
+                        Do
+                            If p(j).Valor = "(" Then prof += 1
+                            If p(j).Valor = ")" Then prof -= 1
+                            If prof = 0 Then Exit Do
+                            If prof = 1 AndAlso p(j).Valor = "," Then
+                                args.Add(New StringBuilder())
+                            ElseIf j > s Then
+                                args(args.Count - 1).Append(p(j).Valor)
+                            End If
+                            j += 1
+                        Loop
+                        r.Append("strpos(lower(").Append(Reescribe(args(1).ToString())).Append("), lower(").Append(Reescribe(args(0).ToString())).Append("))")
+                        i = j
+                    ElseIf t.Es("LIKE") Then
                         r.Append("ILIKE")
                         ' PostgreSQL's LIKE escapes with a backslash unless told otherwise; T-SQL has no
                         ' escape character where it names none.
@@ -136,6 +160,14 @@ Public Module ReescrituraSql
     Private Function Siguiente(p As List(Of Pieza), i As Integer) As Integer
         If i < 0 Then Return -1
         For j = i + 1 To p.Count - 1
+            If p(j).Tipo <> Clase.Espacio Then Return j
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>Index of the last piece that is not white space before i, or -1.</summary>
+    Private Function Anterior(p As List(Of Pieza), i As Integer) As Integer
+        For j = i - 1 To 0 Step -1
             If p(j).Tipo <> Clase.Espacio Then Return j
         Next
         Return -1
