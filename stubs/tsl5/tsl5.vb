@@ -35,9 +35,9 @@ Public Class bbdd
     ''' <summary>
     ''' Entity connection string over the model resources res://*/Modelo.csdl|.ssdl|.msl, with the
     ''' provider System.Data.SqlClient and an inner string in keywords the store's client reads.
-    ''' The password is used as given.
+    ''' The password is used as given. Opcion is not read: the library's one call passes False.
     ''' </summary>
-    Public Shared Function ObtieneEntityConnectionStringSQLServer(Servidor As String, BaseDatos As String, Usuario As String, Password As String, Modelo As String, SeguridadIntegrada As Boolean, Puerto As Integer, Timeout As Integer) As String
+    Public Shared Function ObtieneEntityConnectionStringSQLServer(Servidor As String, BaseDatos As String, Usuario As String, Password As String, Modelo As String, Opcion As Boolean, Puerto As Integer, Timeout As Integer) As String
         Dim inner As New System.Data.Common.DbConnectionStringBuilder()
         inner("Server") = Servidor
         inner("Port") = Puerto
