@@ -1,6 +1,3 @@
-Imports System.Data.Objects.DataClasses
-Imports System.Runtime.CompilerServices
-
 ''' <summary>
 ''' The context an entity is attached to, as an extension of the entity.
 ''' </summary>

@@ -1,6 +1,3 @@
-Imports System.Data.Objects.DataClasses
-Imports System.Runtime.Serialization
-
 <Serializable()>
 <EdmEntityType(NamespaceName:="PLANEAMIENTOModel", Name:="logs")>
 <DataContract(IsReference:=True)>
