@@ -967,39 +967,39 @@ Public Class PLANEAMIENTOEntities
     ''' </summary>
     Public Shared Function ObtieneCBD(Optional Externo As Boolean = True) As tsl5.Datos.BBDD
         If bdPLANEAMIENTO Is Nothing Then
-            ' The object is stored in the shared field before its values are set. If a later line
-            ' throws, the field keeps a partly filled object, and following calls return that
-            ' object instead of retrying.
-            bdPLANEAMIENTO = New tsl5.Datos.BBDD
+            ' The object is stored in the shared field only once all its values are set. If a line
+            ' throws, the field stays Nothing and the next call tries again.
+            Dim nuevo As New tsl5.Datos.BBDD
             ' If this folder exists on the local disk, the server comes from the setting
             ' BDPLProdServExt; on any other workstation it comes from BDPLProdServInt. The schema,
             ' password setting and user are the same in both branches.
             If System.IO.Directory.Exists("c:\jalberen.tfs") Then
-                bdPLANEAMIENTO.DataBase = System.Configuration.ConfigurationManager.AppSettings("BDPLProdEsquema")
-                bdPLANEAMIENTO.Password = System.Configuration.ConfigurationManager.AppSettings("BDPLProdPassInt")
+                nuevo.DataBase = System.Configuration.ConfigurationManager.AppSettings("BDPLProdEsquema")
+                nuevo.Password = System.Configuration.ConfigurationManager.AppSettings("BDPLProdPassInt")
                 ' The user name is fixed in code, not read from configuration, so changing it
                 ' means rebuilding.
-                bdPLANEAMIENTO.Usuario = "planuser01"
-                bdPLANEAMIENTO.Tipo = TipoBD.BDSQLServer
+                nuevo.Usuario = "planuser01"
+                nuevo.Tipo = TipoBD.BDSQLServer
                 ' The setting must have the form server,port. For example, "host1,1433" gives
                 ' Servidor "host1" and Puerto 1433, and anything after a second comma is ignored.
                 ' A value with no comma throws IndexOutOfRangeException. A non-numeric port throws
                 ' InvalidCastException. A missing setting gives Nothing, which throws
                 ' NullReferenceException on Split.
                 Dim s As String = System.Configuration.ConfigurationManager.AppSettings("BDPLProdServExt")
-                bdPLANEAMIENTO.Servidor = s.Split(","c)(0)
-                bdPLANEAMIENTO.Puerto = CInt(s.Split(","c)(1))
+                nuevo.Servidor = s.Split(","c)(0)
+                nuevo.Puerto = CInt(s.Split(","c)(1))
             Else
-                bdPLANEAMIENTO.DataBase = System.Configuration.ConfigurationManager.AppSettings("BDPLProdEsquema")
-                bdPLANEAMIENTO.Password = System.Configuration.ConfigurationManager.AppSettings("BDPLProdPassInt")
-                bdPLANEAMIENTO.Usuario = "planuser01"
-                bdPLANEAMIENTO.Tipo = TipoBD.BDSQLServer
+                nuevo.DataBase = System.Configuration.ConfigurationManager.AppSettings("BDPLProdEsquema")
+                nuevo.Password = System.Configuration.ConfigurationManager.AppSettings("BDPLProdPassInt")
+                nuevo.Usuario = "planuser01"
+                nuevo.Tipo = TipoBD.BDSQLServer
                 ' Uses the same server,port format and has the same failure cases as the branch
                 ' above.
                 Dim s As String = System.Configuration.ConfigurationManager.AppSettings("BDPLProdServInt")
-                bdPLANEAMIENTO.Servidor = s.Split(","c)(0)
-                bdPLANEAMIENTO.Puerto = CInt(s.Split(","c)(1))
+                nuevo.Servidor = s.Split(","c)(0)
+                nuevo.Puerto = CInt(s.Split(","c)(1))
             End If
+            bdPLANEAMIENTO = nuevo
         End If
         Return bdPLANEAMIENTO
     End Function

@@ -132,11 +132,11 @@ Partial Public Class TProfesionales
         Get
             Dim contexto As PLANEAMIENTOEntities = Me.ObtieneContexto
 
-            ' First throws InvalidOperationException when no TProfesionalesTf row has this NumMun.
+            ' Nothing when no TProfesionalesTf row has this NumMun.
             ' With several matches, the query has no ordering, so which Tf comes back is not
             ' fixed. The match is exact text equality, so "07" does not find "7". The returned Tf
             ' may itself be Nothing.
-            Dim tel As String = (From x In contexto.TProfesionalesTf Where x.NumMun = Me.NumMun).First.Tf
+            Dim tel As String = (From x In contexto.TProfesionalesTf Where x.NumMun = Me.NumMun).FirstOrDefault?.Tf
 
             Return tel
 

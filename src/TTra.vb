@@ -81,8 +81,9 @@ Public Class TTra
         Dim x As TTra
 
         If _ListadoTramites Is Nothing Then
-            Dim bd = PLANEAMIENTOEntities.NuevaConexion()
-            _ListadoTramites = bd.TTra.ToList()
+            Using bd = PLANEAMIENTOEntities.NuevaConexion()
+                _ListadoTramites = bd.TTra.ToList()
+            End Using
         End If
 
         x = _ListadoTramites.FirstOrDefault(Function(t) t.Tra = Tramite)

@@ -634,9 +634,9 @@ Public Class T_CEstPla
                                 If FigRel <> "" Then
                                     FigRel = FigRel.Replace("_", "-")
                                     If FigRel.Contains(".") Then 'La figura se identifica con un código completo
-                                        ' A full code that is not found is skipped without notice.
+                                        ' A full code that is not found, or has no TFig, is skipped without notice.
                                         Dim T As T_CEstPla = (From X As T_CEstPla In BD.T_CEstPla Where X.COD = FigRel).FirstOrDefault
-                                        If T IsNot Nothing Then
+                                        If T IsNot Nothing AndAlso T.TFig IsNot Nothing Then
                                             TodasRel.Add(T)
                                         End If
                                     Else
@@ -648,7 +648,10 @@ Public Class T_CEstPla
                                         ' token.
                                         Dim LT As List(Of T_CEstPla) = (From X As T_CEstPla In BD.T_CEstPla Where X.COD.StartsWith(N) AndAlso X.COD.EndsWith("." & FigRel)).ToList
                                         For Each T As T_CEstPla In LT
-                                            TodasRel.Add(T)
+                                            ' Entries without a TFig are left out because the sort below reads TFig.Nor.
+                                            If T.TFig IsNot Nothing Then
+                                                TodasRel.Add(T)
+                                            End If
                                         Next
                                     End If
                                 End If

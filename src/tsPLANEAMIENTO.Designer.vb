@@ -407,7 +407,7 @@ Public Class TNewCartografia
     
     Public ReadOnly Property GeoReferenciacion As String
         Get
-            Return If(GeoRef = 0, "NO", "SI")
+            Return If(GeoRef.GetValueOrDefault = 0, "NO", "SI")
         End Get
         
     End Property

@@ -8,7 +8,7 @@ Public Class Detalles
         Datos.Prepara()
         Using bd = PLANEAMIENTOEntities.NuevaConexion()
             Dim f = Datos.Figura(bd, "78.PGOU.1", "78001", "BPGOU", "Con grupos", Nothing)
-            f.REL = "78.PERI.1#PP_1-"
+            f.REL = "78.PERI.1#PP_1-Q#78.Y.Q"
             Dim g = Datos.Figura(bd, "78.PGOU.2", "78001", "BPGOU", "Sin grupos", Nothing)
             g.REL = "PERI2 - Q"
             Datos.Figura(bd, "78.PERI.1", "78001", "BPERI", "", Nothing)
@@ -111,7 +111,7 @@ Public Class Detalles
             bd.AddToTProfesionales(sinTelefono)
             bd.SaveChanges()
             Assert.Equal("955 000 001", p.Telefono)
-            Assert.Throws(Of InvalidOperationException)(Function() sinTelefono.Telefono)
+            Assert.Null(sinTelefono.Telefono)
         End Using
     End Sub
 End Class

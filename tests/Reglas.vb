@@ -151,5 +151,6 @@ Public Class Reglas
         Assert.Equal("", New TNewCartografia().NombreFichero)
         Assert.Equal("SI", New TNewCartografia With {.GeoRef = True}.GeoReferenciacion)
         Assert.Equal("NO", New TNewCartografia With {.GeoRef = False}.GeoReferenciacion)
+        Assert.Equal("NO", New TNewCartografia().GeoReferenciacion)
     End Sub
 End Class
