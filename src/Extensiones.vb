@@ -18,18 +18,18 @@ Partial Public Class T_LEstPla
                         ' 2020, COM "045 a b 12" gives
                         ' "Boletines\BOP\BOP_2020_03_05_N045.pdf". A null FEC or COM throws
                         ' and ends as "".
-                        Dim S1 As String = "Boletines\" & ORG & "\" & ORG & "_" & FEC.Value.ToString("yyyy_MM_dd") & "_N" & COM.Split(" ")(0) & ".pdf"
+                        Dim rut As String = "Boletines\" & ORG & "\" & ORG & "_" & FEC.Value.ToString("yyyy_MM_dd") & "_N" & COM.Split(" ")(0) & ".pdf"
 
 
 
-                        If IO.File.Exists(PLANEAMIENTOEntities.RutaInicialDocumentos + S1) Then
+                        If IO.File.Exists(PLANEAMIENTOEntities.RutaInicialDocumentos + rut) Then
                             ' Exactly four space-separated words are needed, with the fourth
                             ' read as the PDF page. A double space adds an empty word and
                             ' changes the count.
                             If COM.Split(" ").Count = 4 Then
-                                Return S1 & "#page=" & COM.Split(" ")(3)
+                                Return rut & "#page=" & COM.Split(" ")(3)
                             Else
-                                Return S1
+                                Return rut
                             End If
 
                         Else
@@ -116,8 +116,8 @@ Partial Public Class T_LEstPla
     Public ReadOnly Property Tramite As String
         Get
             Try
-                Dim x = CType(Me.ObtieneContexto(), PLANEAMIENTOEntities)
-                Dim tr = (From ti In x.TTra
+                Dim BD As PLANEAMIENTOEntities = Me.ObtieneContexto
+                Dim tr = (From ti In BD.TTra
                           Where ti.Tra = Me.TRA).FirstOrDefault
                 If tr IsNot Nothing Then
                     Return tr.DenTra
@@ -170,15 +170,15 @@ Partial Public Class T_COrdMun
             ' The municipality list is loaded once from this entity's context and reused for
             ' every entity, so later changes to TMun are not seen.
             If PLANEAMIENTOEntities.ListaMunicipios Is Nothing Then
-                Dim x = CType(PLANEAMIENTOEntities.obtieneContexto(Me), PLANEAMIENTOEntities)
-                PLANEAMIENTOEntities.ListaMunicipios = (x.TMun).ToList
+                Dim BD As PLANEAMIENTOEntities = PLANEAMIENTOEntities.obtieneContexto(Me)
+                PLANEAMIENTOEntities.ListaMunicipios = BD.TMun.ToList
 
             End If
-            Dim citx = (From Mun In PLANEAMIENTOEntities.ListaMunicipios
-                        Where Mun.NumMun = Me.MUN.NothingAVacio()).FirstOrDefault
+            Dim MunEncontrado = (From Mun In PLANEAMIENTOEntities.ListaMunicipios
+                                 Where Mun.NumMun = Me.MUN.NothingAVacio()).FirstOrDefault
 
-            If citx IsNot Nothing Then
-                Return citx.Mun
+            If MunEncontrado IsNot Nothing Then
+                Return MunEncontrado.Mun
             Else
                 Return ""
             End If
@@ -193,15 +193,15 @@ Partial Public Class T_CViasPecuarias
     Public ReadOnly Property Municipio As String
         Get
             If PLANEAMIENTOEntities.ListaMunicipios Is Nothing Then
-                Dim x = CType(PLANEAMIENTOEntities.obtieneContexto(Me), PLANEAMIENTOEntities)
-                PLANEAMIENTOEntities.ListaMunicipios = (x.TMun).ToList
+                Dim BD As PLANEAMIENTOEntities = PLANEAMIENTOEntities.obtieneContexto(Me)
+                PLANEAMIENTOEntities.ListaMunicipios = BD.TMun.ToList
 
             End If
-            Dim citx = (From Mun In PLANEAMIENTOEntities.ListaMunicipios
-                        Where Mun.NumMun = Me.MUN.NothingAVacio()).FirstOrDefault
+            Dim MunEncontrado = (From Mun In PLANEAMIENTOEntities.ListaMunicipios
+                                 Where Mun.NumMun = Me.MUN.NothingAVacio()).FirstOrDefault
 
-            If citx IsNot Nothing Then
-                Return citx.Mun
+            If MunEncontrado IsNot Nothing Then
+                Return MunEncontrado.Mun
             Else
                 Return ""
             End If

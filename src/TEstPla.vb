@@ -72,7 +72,7 @@ Public Class TEstPla
             ' a base of "X:\Base\" and NumMun "041" give
             ' "X:\Base\Planem\Norm_Urb\041\PlanGenTram". A NumMun of Nothing adds nothing to the
             ' path, so the result is "...\Norm_Urb\\PlanGenTram".
-            If Directory.Exists(PLANEAMIENTOEntities.RutaInicialDocumentos & "Planem\Norm_Urb\" & Me.NumMun & "\PlanGenTram") = True Then
+            If Directory.Exists(PLANEAMIENTOEntities.RutaInicialDocumentos & "Planem\Norm_Urb\" & Me.NumMun & "\PlanGenTram") Then
                 ' Only files directly in the folder count; subfolders are not searched. Thumbs.db
                 ' is the thumbnail cache that Windows Explorer writes, so a folder holding only
                 ' that file reports no documentation. The EndsWith match is case-sensitive and
@@ -93,7 +93,7 @@ Public Class TEstPla
             Dim lDirectorio As New DirectoryInfo(ls_Direccion)
             ' DirectoryInfo.Exists returns False on any error, such as denied access or an invalid
             ' path, so an unreadable folder looks the same as a missing one.
-            If lDirectorio.Exists Then Return True Else Return False
+            Return lDirectorio.Exists
         End Get
     End Property
 
@@ -105,7 +105,7 @@ Public Class TEstPla
         Get
             Dim ls_Direccion As String = PLANEAMIENTOEntities.RutaInicialDocumentos & "Planem\Norm_Urb\" & Me.NumMun & "\PlanGen"
             Dim lDirectorio As New DirectoryInfo(ls_Direccion)
-            If lDirectorio.Exists Then Return True Else Return False
+            Return lDirectorio.Exists
         End Get
     End Property
 

@@ -136,9 +136,7 @@ Partial Public Class TProfesionales
             ' With several matches, the query has no ordering, so which Tf comes back is not
             ' fixed. The match is exact text equality, so "07" does not find "7". The returned Tf
             ' may itself be Nothing.
-            Dim tel As String = (From x In contexto.TProfesionalesTf Where x.NumMun = Me.NumMun).FirstOrDefault?.Tf
-
-            Return tel
+            Return (From x In contexto.TProfesionalesTf Where x.NumMun = Me.NumMun).FirstOrDefault?.Tf
 
         End Get
     End Property

@@ -601,7 +601,6 @@ Public Class T_CEstPla
     ''' </summary>
     Function TienePermisos(Restricciones As String) As Boolean
         If Restricciones <> "" Then
-            Dim rr() As String = Restricciones.Split(",")
             If CMU.StartsWith("000") Then
                 Return True
             Else
@@ -665,7 +664,6 @@ Public Class T_CEstPla
                     ' Without a "#" every "-" token is a bare last segment. There is no "_"
                     ' restoring and no full-code lookup. Example: COD "A.X.1" with REL "B-C"
                     ' fetches codes starting "A." and ending ".B" or ".C".
-                    Dim rr() As String = REL.Split("-")
                     Dim TodasRel As New List(Of T_CEstPla)
                     Dim FR() As String = REL.Split("-")
                     For Each FigRel As String In FR
@@ -916,8 +914,8 @@ Public Class T_CEstPla
         End If
 
         If TextoABuscar <> "" Then
-            Dim TT() As String = {"DEN", "COD"}
-            Dim Expresion As String = tsWPF.Utilidades.Varias.GeneraExpresionBusqueda(TextoABuscar, Nothing, TT, Nothing, Nothing, "and")
+            Dim CamposTexto() As String = {"DEN", "COD"}
+            Dim Expresion As String = tsWPF.Utilidades.Varias.GeneraExpresionBusqueda(TextoABuscar, Nothing, CamposTexto, Nothing, Nothing, "and")
             Q = Q.Where(Expresion, Param)
         End If
 

@@ -36,11 +36,11 @@ Partial Public Class T_LOrdMun
         Get
             Try
                 ' Any failure, such as getting no context, ends in "".
-                Dim trans As PLANEAMIENTOEntities = CType(EntityExtensions.ObtieneContexto(Me), PLANEAMIENTOEntities)
+                Dim BD As PLANEAMIENTOEntities = Me.ObtieneContexto
                 ' This lookup runs a database query on every read.
-                Dim o = trans.TTra.FirstOrDefault(Function(x) x.Tra = Me.TRA)
-                If o IsNot Nothing Then
-                    Return o.DenTra
+                Dim tr = BD.TTra.FirstOrDefault(Function(x) x.Tra = Me.TRA)
+                If tr IsNot Nothing Then
+                    Return tr.DenTra
                 End If
                 Return Me.TRA.NothingAVacio
             Catch ex As Exception
@@ -80,11 +80,11 @@ Partial Public Class T_LViasPecuarias
     Public ReadOnly Property Tramite As String
         Get
             Try
-                Dim trans As PLANEAMIENTOEntities = CType(EntityExtensions.ObtieneContexto(Me), PLANEAMIENTOEntities)
+                Dim BD As PLANEAMIENTOEntities = Me.ObtieneContexto
                 ' This lookup queries on every read, so avoid it in loops over many rows.
-                Dim o = trans.TTra.FirstOrDefault(Function(x) x.Tra = Me.TRA)
-                If o IsNot Nothing Then
-                    Return o.DenTra
+                Dim tr = BD.TTra.FirstOrDefault(Function(x) x.Tra = Me.TRA)
+                If tr IsNot Nothing Then
+                    Return tr.DenTra
                 End If
                 Return Me.TRA.NothingAVacio
             Catch ex As Exception

@@ -552,7 +552,7 @@ Public Class TMunSevilla
     ''' entry.
     ''' </summary>
     Public Shared Function ObtieneMunicipios(bd As PLANEAMIENTOEntities, Restricciones As String) As List(Of TMunSevilla)
-        Dim res As New List(Of TMunSevilla)
+        Dim res As List(Of TMunSevilla)
         ' In VB a Nothing string compares equal to "", so both Nothing and "" skip filtering and
         ' list every municipality.
         If Restricciones <> "" Then
@@ -590,8 +590,7 @@ Public Class TMunSevilla
         m.NumOrden = 0
         ' Inserted after sorting so it stays first whatever its name would sort as.
         res.Insert(0, m)
-        ' ToList hands back a new list rather than the one built above.
-        Return res.ToList
+        Return res
     End Function
 
 End Class

@@ -396,8 +396,7 @@ Public Class TNewCartografia
     Public ReadOnly Property NombreFichero As String
         Get
             Try
-                Dim fn = "\suBK\Planos\cardwg2\" & NombreArchivo.Split("_"c)(0) & "\" & NombreArchivo
-                Return fn
+                Return "\suBK\Planos\cardwg2\" & NombreArchivo.Split("_"c)(0) & "\" & NombreArchivo
             Catch ex As Exception
                 Return ""
             End Try
